@@ -128,3 +128,16 @@ namespace Hangman
         }
     }
 }
+
+namespace Hangman
+{
+    class Program
+    {
+        internal static readonly string[] words = { "cat", "rope", "apple", "gibbet", "gallows" };
+
+        static void Main()
+        {
+            new Game(words[new Random().Next(words.Length)]);
+        }
+    }
+}
