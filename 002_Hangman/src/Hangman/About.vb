@@ -1,0 +1,5 @@
+Namespace Hangman
+Public Class About
+
+End Class
+End Namespace

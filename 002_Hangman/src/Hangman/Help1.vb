@@ -1,0 +1,5 @@
+Namespace Hangman
+Public Class Help1
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace Hangman
+Public Class Help2
+
+End Class
+End Namespace
