@@ -73,5 +73,9 @@ public class HangMan
 
   public void OnAboutActivate (object o, EventArgs args)
   {
+    AboutDialog about = new AboutDialog ();
+    about.ProgramName = "HangMan";
+    about.Run ();
+    about.Destroy ();
   }
 }
