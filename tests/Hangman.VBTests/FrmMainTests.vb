@@ -51,8 +51,8 @@ Public Class FrmMainTests
 	Public Sub ARepeatOrAnEmptyGuessIsRefused()
 		LoadList("cat")
 		Guess("X")
-		Assert.Equal({"Silly moo!"}, Guess("X"))
-		Assert.Equal({"Silly moo!"}, Guess(""))
+		Assert.Equal({"You have already guessed that letter!"}, Guess("X"))
+		Assert.Equal({"You have already guessed that letter!"}, Guess(""))
 		Assert.Equal(" X", Game.lblGuesses.Text)
 	End Sub
 
@@ -61,7 +61,7 @@ Public Class FrmMainTests
 		LoadList("cat")
 		Guess("C")
 		Guess("A")
-		Assert.Equal({"Winner!"}, Guess("T"))
+		Assert.Equal({"You win! Woo!"}, Guess("T"))
 		Assert.Equal("_ _ _ ", Game.lblWord.Text)
 	End Sub
 
@@ -71,7 +71,7 @@ Public Class FrmMainTests
 		For Each Letter In "BDEFGHIJK"
 			Assert.Empty(Guess(Letter))
 		Next
-		Assert.Equal({"Loser!"}, Guess("L"))
+		Assert.Equal({"You lost!" & vbLf & "The word was CAT"}, Guess("L"))
 		Assert.Equal("", Game.lblGuesses.Text)
 		Assert.Equal("", Game.txtHangMan.Text)
 	End Sub
