@@ -127,10 +127,7 @@ namespace Hangman
             Environment.Exit(0);
         }
     }
-}
 
-namespace Hangman
-{
     class Program
     {
         internal static readonly string[] words = { "cat", "rope", "apple", "gibbet", "gallows" };
