@@ -50,7 +50,11 @@ namespace Xamarin.Forms
             public Task<Stream> GetStreamAsync(Uri uri, CancellationToken cancellationToken) => throw new NotSupportedException("no network on the device stand-in");
             public IIsolatedStorageFile GetUserStoreForApplication() => throw new NotSupportedException("no storage on the device stand-in");
             public void OpenUriAction(Uri uri) => Platform.Android.FormsAppCompatActivity.Launcher.Opened(uri);
-            public void StartTimer(TimeSpan interval, Func<bool> callback) => new Timer(_ => callback(), null, interval, Timeout.InfiniteTimeSpan);
+            public void StartTimer(TimeSpan interval, Func<bool> callback)
+            {
+                Timer timer = null;
+                timer = new Timer(_ => { if (!callback()) timer.Dispose(); }, null, interval, interval);
+            }
             public void QuitApplication() => Environment.Exit(0);
             public SizeRequest GetNativeSize(VisualElement view, double widthConstraint, double heightConstraint) => new SizeRequest(new Size(100, 40));
         }
