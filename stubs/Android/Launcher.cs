@@ -68,19 +68,22 @@ namespace HangMan.Droid
         {
             string[] words = line.Trim().Split(' ', 2);
             string argument = words.Length > 1 ? words[1] : "";
+            var named = Named();
+            ShellItem item = Shell.Current.Items.FirstOrDefault(i => i.Title == argument);
+            Element tapped = named.FirstOrDefault(e => e.Key == argument).Value;
             switch (words[0])
             {
-                case "go" when Shell.Current.Items.Any(i => i.Title == argument):
-                    Shell.Current.CurrentItem = Shell.Current.Items.First(i => i.Title == argument);
+                case "go" when item != null:
+                    Shell.Current.CurrentItem = item;
                     ShowContent();
                     break;
-                case "tap" when Named().FirstOrDefault(e => e.Key == argument).Value is RadioButton radio:
+                case "tap" when tapped is RadioButton radio:
                     radio.IsChecked = true;
                     break;
-                case "tap" when Named().FirstOrDefault(e => e.Key == argument).Value is Button button:
+                case "tap" when tapped is Button button:
                     ((IButtonController)button).SendClicked();
                     break;
-                case "type" when Named().Select(e => e.Value).OfType<Entry>().FirstOrDefault() is Entry entry:
+                case "type" when named.Select(e => e.Value).OfType<Entry>().FirstOrDefault() is Entry entry:
                     foreach (char letter in argument)
                         if (entry.IsEnabled)
                             entry.Text = letter.ToString();

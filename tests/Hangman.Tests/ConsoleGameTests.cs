@@ -46,10 +46,15 @@ namespace Hangman.Tests
             lock (screen) throw new Exception("not shown: " + text + "\n" + screen);
         }
 
+        void Send(string keys)
+        {
+            game.StandardInput.Write(keys);
+            game.StandardInput.Flush();
+        }
+
         string Type(char key, int attempts)
         {
-            game.StandardInput.Write(key);
-            game.StandardInput.Flush();
+            Send(key.ToString());
             return WaitFor("Attempts: " + attempts);
         }
 
@@ -67,15 +72,13 @@ namespace Hangman.Tests
             int attempts = 0;
             foreach (char letter in letters)
             {
-                game.StandardInput.Write(char.ToUpper(letter));
-                game.StandardInput.Flush();
+                Send(char.ToUpper(letter).ToString());
                 attempts++;
                 Thread.Sleep(200);
                 lock (screen) if (screen.ToString().Contains("Congrats!")) break;
             }
             Assert.Contains("Congrats! You won the game in " + attempts + " attempts", WaitFor("Press any key to exit"));
-            game.StandardInput.Write("\r");
-            game.StandardInput.Flush();
+            Send("\r");
             Assert.True(game.WaitForExit(10000));
         }
 
@@ -85,15 +88,14 @@ namespace Hangman.Tests
             string[] candidates = Candidates();
             var misses = "abcdefghijklmnopqrstuvwxyz".Where(c => !candidates.Any(w => w.Contains(c))).Take(11).ToArray();
             Type(misses[0], 1);
-            game.StandardInput.Write("1" + misses[0]);
+            Send("1" + misses[0]);
             string shown = Type(misses[1], 2);
             Assert.DoesNotContain("Attempts: 3", shown);
             Assert.Contains("Wrong guesses: " + misses[0] + ", " + misses[1] + ", \r", shown);
             for (int i = 2; i < 10; i++) Type(misses[i], i + 1);
             Assert.Contains("------------", WaitFor("Attempts: 10"));
             Assert.DoesNotContain("Boo-hoo", WaitFor("Attempts: 10"));
-            game.StandardInput.Write(misses[10]);
-            game.StandardInput.Flush();
+            Send(misses[10].ToString());
             Assert.Contains("Boo-hoo! You lost the game! The word was " + candidates.Single(), WaitFor("Press any key to exit"));
         }
     }

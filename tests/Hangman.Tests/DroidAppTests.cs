@@ -32,6 +32,8 @@ namespace Hangman.Tests
 
         T Named<T>(string name) => (T)launcher.Page.GetType().GetField(name, BindingFlags.NonPublic | BindingFlags.Instance).GetValue(launcher.Page);
 
+        string Picture => ((FileImageSource)Named<Image>("MyPendu").Source).File;
+
         string Word => (string)typeof(ItemsPage).GetField("m_sMotATrouver", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(launcher.Page);
 
         string Misses(int count) => new string("ABCDEFGHIJKLMNOPQRSTUVWXYZ".Where(c => !Word.Contains(c)).Take(count).ToArray());
@@ -80,7 +82,7 @@ namespace Hangman.Tests
             Do("type " + char.ToLower(hit));
             Assert.Equal(Word.Count(c => c == hit), Named<Label>("MyMot").Text.Count(c => c == hit));
             Do("type 1" + Misses(1));
-            Assert.Equal("position1.png", ((FileImageSource)Named<Image>("MyPendu").Source).File);
+            Assert.Equal("position1.png", Picture);
             Assert.Equal(hit + Misses(1), Named<Label>("MySaisie").Text);
             Assert.Equal("", Named<Entry>("MyEntry").Text);
         }
@@ -100,9 +102,9 @@ namespace Hangman.Tests
             Start("fr-FR");
             Do("go Jeu");
             Assert.DoesNotContain("[alert]", Do("type " + Misses(9)));
-            Assert.Equal("position9.png", ((FileImageSource)Named<Image>("MyPendu").Source).File);
+            Assert.Equal("position9.png", Picture);
             Assert.Contains("[alert] HangMan: Perdu [Ok]", Do("type " + Misses(10).Last()));
-            Assert.Equal("position10.png", ((FileImageSource)Named<Image>("MyPendu").Source).File);
+            Assert.Equal("position10.png", Picture);
             Assert.Equal(Word, Named<Label>("MyMot").Text);
             Assert.False(Named<Entry>("MyEntry").IsEnabled);
         }
@@ -114,7 +116,7 @@ namespace Hangman.Tests
             Do("go Game");
             Do("type " + Misses(10));
             Do("tap MyRefresh");
-            Assert.Equal("detail_farwest.png", ((FileImageSource)Named<Image>("MyPendu").Source).File);
+            Assert.Equal("detail_farwest.png", Picture);
             Assert.DoesNotContain(Named<Label>("MyMot").Text, c => char.IsLetter(c));
             Assert.True(Named<Entry>("MyEntry").IsEnabled);
         }

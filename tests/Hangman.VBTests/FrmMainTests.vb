@@ -11,11 +11,11 @@ Public Class FrmMainTests
 		Game.Dispose()
 	End Sub
 
-	Private Function LoadList(ByVal ParamArray words() As String) As List(Of String)
+	Private Sub LoadList(ByVal ParamArray words() As String)
 		Dim File = Path.GetTempFileName() & ".txt"
 		IO.File.WriteAllLines(File, words)
-		Return Dialogs.Answer(Sub() Game.mnuLoad.PerformClick(), File)
-	End Function
+		Dialogs.Answer(Sub() Game.mnuLoad.PerformClick(), File)
+	End Sub
 
 	Private Function Guess(ByVal letter As String) As List(Of String)
 		Game.txtGuess.Text = letter
