@@ -15,5 +15,12 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.Hangman.frmHang
         End Sub
+
+        'Mono draws no text in a bordered Label (the lblWort boxes) unless text rendering is compatible.
+        Protected Shared Shadows ReadOnly Property UseCompatibleTextRendering() As Boolean
+            Get
+                Return True
+            End Get
+        End Property
     End Class
 End Namespace
