@@ -25,13 +25,16 @@ Public Class TextStream
 
 	Public ReadOnly Property AtEndOfStream() As Boolean
 		Get
-			If Reader.Peek() < 0 Then Reader.Close() : Return True
-			Return False
+			Return Reader.Peek() < 0
 		End Get
 	End Property
 
 	Public Function ReadLine() As String
 		Return Reader.ReadLine()
 	End Function
+
+	Public Sub Close()
+		Reader.Close()
+	End Sub
 End Class
 End Namespace

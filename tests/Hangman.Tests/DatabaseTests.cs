@@ -29,11 +29,11 @@ namespace Hangman.Tests
         }
 
         [Fact]
-        public void ChangeAppliesToEveryRowAndDeleteEmptiesTheTable()
+        public void ChangeAppliesToItsRowAndDeleteEmptiesTheTable()
         {
             var db = TwoRows();
-            db.changeInTable("plan", 1, "COLOR = 'green'");
-            Assert.Equal(new[] { "green", "green" }, db.readFromTable("COLOR", "plan"));
+            db.changeInTable("plan", 2, "COLOR = 'green'");
+            Assert.Equal(new[] { "red", "green" }, db.readFromTable("COLOR", "plan"));
             db.deleteAllFromTable("plan");
             Assert.Empty(db.readFromTable("ID", "plan"));
         }

@@ -94,6 +94,9 @@ namespace Hangman.Tests
             Do("go Juego");
             Assert.Contains("[alert] HangMan: Ganado [Ok]", Do("type " + new string(Word.Where(char.IsLetter).Distinct().ToArray())));
             Assert.False(Named<Entry>("MyEntry").IsEnabled);
+            System.Array.Fill(((ItemsPage)launcher.Page).MyDico, "ÁRBOL");
+            Do("tap MyRefresh");
+            Assert.Contains("[alert] HangMan: Ganado [Ok]", Do("type árbol"));
         }
 
         [Fact]

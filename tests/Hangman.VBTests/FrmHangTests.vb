@@ -24,8 +24,12 @@ Public Class FrmHangTests
 
 	''' <summary>Chooses a list through Wörterliste > wählen..., as Windows writes it.</summary>
 	Private Function ChooseList(ByVal ParamArray words() As String) As String
+		Return ChooseFile(String.Join(vbCrLf, words) & vbCrLf)
+	End Function
+
+	Private Function ChooseFile(ByVal text As String) As String
 		Dim File = Path.GetTempFileName() & ".txt"
-		IO.File.WriteAllText(File, String.Join(vbCrLf, words) & vbCrLf)
+		IO.File.WriteAllText(File, text)
 		Dialogs.Answer(Sub() Game.WählenToolStripMenuItem.PerformClick(), File)
 		Assert.Equal(File, Settings("ofdfile"))
 		Return File
@@ -68,7 +72,7 @@ Public Class FrmHangTests
 		For Each Letter In "GUTENA"
 			Assert.Empty(Click(Letter))
 		Next
-		Assert.Equal({"Glückwunsch! Du hast das Wort: Guten Tag" & vbCr & " erraten."}, Click("0"))
+		Assert.Equal({"Glückwunsch! Du hast das Wort: Guten Tag erraten."}, Click("0"))
 		Assert.Equal("1", Game.lblrw.Text)
 		Assert.False(Game.cmdZ.Enabled)
 		Settings.Save()
@@ -76,6 +80,22 @@ Public Class FrmHangTests
 		Assert.Equal(1, Settings("richtigeWörter"))
 		Assert.Equal(List, Settings("ofdfile"))
 		Assert.Equal(False, Settings("firststart"))
+	End Sub
+
+	<Fact>
+	Public Sub EveryLetterHasABoxWhateverTheLinesEndWithAndLongerEntriesAreLeftOut()
+		ChooseFile("Baum" & vbLf & "Baum" & vbLf)
+		Click("B") : Click("A") : Click("U")
+		Assert.Equal("  ", Box(3))
+		Assert.Equal({"Glückwunsch! Du hast das Wort: Baum erraten."}, Click("M"))
+		ChooseList("Donaudampfboote")
+		Assert.Empty(Click("D"))
+		Assert.Equal("D", Box(5))
+		ChooseList("Donaudampfschifffahrt", "Baum", "Donaudampfschifffahrt")
+		For i = 1 To 5
+			Assert.Equal(4, Enumerable.Range(0, 15).Count(Function(b) Game.Controls("lblWort" & b).Visible))
+			Game.cmdneu.PerformClick()
+		Next
 	End Sub
 
 	<Fact>
@@ -89,7 +109,7 @@ Public Class FrmHangTests
 			Assert.Empty(Click(Letter))
 		Next
 		Assert.True(Game.pb6.Visible)
-		Assert.Equal({"Du hast verloren.   Wort: Baum" & vbCr}, Click("J"))
+		Assert.Equal({"Du hast verloren.   Wort: Baum"}, Click("J"))
 		Assert.True(Game.pb7.Visible)
 		Assert.Equal(0, Settings("richtigeWörter"))
 		Assert.Equal("Baum", String.Concat(Enumerable.Range(0, 4).Select(AddressOf Box)))

@@ -296,10 +296,9 @@ Public Class frmHang
                 ' for a space. Boxes still showing "  " never match.
                 If Me.Controls.Item("lblWort" & b).Text = UCase(Buchstaben(b)) Or Me.Controls.Item("lblWort" & b).Text = "_" Then anzahlR = anzahlR + 1
             Next
-            ' The last character of the entry never gets a box (neu shows only 0 to UBound-1), so
-            ' a solved word has UBound matches. Example: "Baum" plus a trailing carriage return
-            ' has UBound 4, and 4 solved boxes win.
-            If anzahlR = UBound(Buchstaben) Then
+            ' Every character of the word has a box, so a solved word has UBound + 1 matches.
+            ' Example: "Baum" has UBound 3, and 4 solved boxes win.
+            If anzahlR = UBound(Buchstaben) + 1 Then
                 My.Settings.richtigeWörter = My.Settings.richtigeWörter + 1
                 lblrw.Text = My.Settings.richtigeWörter
                 MsgBox("Glückwunsch! Du hast das Wort: " & Wort & " erraten.")
@@ -384,16 +383,16 @@ Public Class frmHang
         End Try
 
 
-        ' With CRLF line endings, each entry keeps its trailing carriage return after splitting on
-        ' vbLf. That is the last character that gets no box.
-        Woerter = Split(fileReader, vbLf)
-        ' The upper bound of Random.Next is exclusive, so the last element is never picked.
-        ' Example: "Haus\r\nBaum\r\n" splits into 3 parts, UBound is 2, and only index 0 or 1 is
-        ' chosen, never the empty part after the final line feed.
-        rw = rnd.Next(0, UBound(Woerter))
+        ' Carriage returns are dropped, so CRLF and LF files give the same entries. Entries longer
+        ' than the 15 boxes are left out.
+        Woerter = Array.FindAll(Split(Replace(fileReader, vbCr, ""), vbLf), Function(w) w.Length <= 15)
+        ' The upper bound of Random.Next is exclusive. An empty last element, the part after a
+        ' final line feed, is never picked; a last line without a line feed can be.
+        ' Example: "Haus\r\nBaum\r\n" splits into 3 parts, and only index 0 or 1 is chosen.
+        rw = rnd.Next(0, If(Woerter(UBound(Woerter)) = "", UBound(Woerter), UBound(Woerter) + 1))
         Wort = Woerter(rw)
         Buchstaben = Wort.ToCharArray
-        For b = 0 To UBound(Buchstaben) - 1
+        For b = 0 To UBound(Buchstaben)
 
             Me.Controls.Item("lblWort" & b).Visible = True
             ' Two spaces keep the auto-sized box as wide as a letter, and they never equal a
@@ -421,9 +420,10 @@ Public Class frmHang
     End Sub
 
     Private Sub FarbenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FarbenToolStripMenuItem.Click
-        cd.ShowDialog()
-        My.Settings.farbe = cd.Color
-        BackColor = My.Settings.farbe
+        If cd.ShowDialog() = DialogResult.OK Then
+            My.Settings.farbe = cd.Color
+            BackColor = My.Settings.farbe
+        End If
     End Sub
 
     Private Sub FarbeZurücksetztenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FarbeZurücksetztenToolStripMenuItem.Click

@@ -178,6 +178,7 @@ Public Class frmMain
 			' typed.
 			Words.Add(UCase(txtWords.ReadLine))
 		Loop
+		txtWords.Close()
 
 		NumberOfWords = Words.Count
 	End Sub

@@ -140,8 +140,8 @@ namespace HangMan.Views
 
             if (!string.IsNullOrWhiteSpace(args.NewTextValue))
             {
-                // si lettre entre A et Z
-                if (args.NewTextValue[0]>=65 && args.NewTextValue[0]<=122)
+                // si lettre, accentuée ou non
+                if (Char.IsLetter(args.NewTextValue[0]))
                 {
                     // on balaye le mot à trouver
                     Char[] myStringBuilder;

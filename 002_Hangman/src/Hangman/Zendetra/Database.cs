@@ -136,9 +136,10 @@ namespace Hangman.Zendetra
 
             command.ExecuteNonQuery();
 
-            // The query is the SET clause, for example "COLOR = 'red'". With no WHERE clause, it
-            // applies to every row of the table.
-            command.CommandText = "UPDATE " + tableName + " SET " + query + ";";
+            // The query is the SET clause, for example "COLOR = 'red'". It applies to the row whose
+            // ROWID is row, the same numbering that returnFromTable counts in.
+            command.CommandText = "UPDATE " + tableName + " SET " + query + " WHERE ROWID = $row;";
+            command.Parameters.AddWithValue("$row", row);
             command.ExecuteNonQuery();
 
             command.Dispose();
