@@ -43,12 +43,15 @@ Public Class FrmHangTests
 		Return Game.Controls("lblWort" & index).Text
 	End Function
 
+	Private Function ShownBoxes() As Integer
+		Return Enumerable.Range(0, 15).Count(Function(i) Game.Controls("lblWort" & i).Visible)
+	End Function
+
 	<Fact>
 	Public Sub FirstStartWelcomesAndPlaysTheDefaultListLaterStartsDoNot()
 		Assert.Equal({"Willkommen bei Hangman! Lesen sie bitte die 'ReadMe' Datei."}, Welcome)
 		Dim Words = File.ReadAllText("Woerterliste_Allgemein.txt").Split(CChar(vbLf))
-		Dim Shown = Enumerable.Range(0, 15).Count(Function(i) Game.Controls("lblWort" & i).Visible)
-		Assert.Contains(Shown + 1, Words.Select(Function(w) w.Length))
+		Assert.Contains(ShownBoxes() + 1, Words.Select(Function(w) w.Length))
 		Assert.Empty(Start())
 	End Sub
 
@@ -93,7 +96,7 @@ Public Class FrmHangTests
 		Assert.Equal("D", Box(5))
 		ChooseList("Donaudampfschifffahrt", "Baum", "Donaudampfschifffahrt")
 		For i = 1 To 5
-			Assert.Equal(4, Enumerable.Range(0, 15).Count(Function(b) Game.Controls("lblWort" & b).Visible))
+			Assert.Equal(4, ShownBoxes())
 			Game.cmdneu.PerformClick()
 		Next
 	End Sub
