@@ -19,7 +19,7 @@ Public Class frmHang
     Private Sub cmdA_Click(sender As Object, e As EventArgs) Handles cmdA.Click
         wahl = "a"
         wahl2 = "A"
-        x()
+        raten()
         ' The button is disabled after the guess, so the same letter cannot count twice. KeyDown
         ' checks Enabled for the same reason.
         cmdA.Enabled = False
@@ -28,182 +28,182 @@ Public Class frmHang
     Private Sub cmdB_Click(sender As Object, e As EventArgs) Handles cmdB.Click
         wahl = "b"
         wahl2 = "B"
-        x()
+        raten()
         cmdB.Enabled = False
     End Sub
 
     Private Sub cmdC_Click(sender As Object, e As EventArgs) Handles cmdC.Click
         wahl = "c"
         wahl2 = "C"
-        x()
+        raten()
         cmdC.Enabled = False
     End Sub
 
     Private Sub cmdD_Click(sender As Object, e As EventArgs) Handles cmdD.Click
         wahl = "d"
         wahl2 = "D"
-        x()
+        raten()
         cmdD.Enabled = False
     End Sub
 
     Private Sub cmdE_Click(sender As Object, e As EventArgs) Handles cmdE.Click
         wahl = "e"
         wahl2 = "E"
-        x()
+        raten()
         cmdE.Enabled = False
     End Sub
 
     Private Sub cmdF_Click(sender As Object, e As EventArgs) Handles cmdF.Click
         wahl = "f"
         wahl2 = "F"
-        x()
+        raten()
         cmdF.Enabled = False
     End Sub
 
     Private Sub cmdG_Click(sender As Object, e As EventArgs) Handles cmdG.Click
         wahl = "g"
         wahl2 = "G"
-        x()
+        raten()
         cmdG.Enabled = False
     End Sub
 
     Private Sub cmdH_Click(sender As Object, e As EventArgs) Handles cmdH.Click
         wahl = "h"
         wahl2 = "H"
-        x()
+        raten()
         cmdH.Enabled = False
     End Sub
 
     Private Sub cmdI_Click(sender As Object, e As EventArgs) Handles cmdI.Click
         wahl = "i"
         wahl2 = "I"
-        x()
+        raten()
         cmdI.Enabled = False
     End Sub
 
     Private Sub cmdJ_Click(sender As Object, e As EventArgs) Handles cmdJ.Click
         wahl = "j"
         wahl2 = "J"
-        x()
+        raten()
         cmdJ.Enabled = False
     End Sub
 
     Private Sub cmdK_Click(sender As Object, e As EventArgs) Handles cmdK.Click
         wahl = "k"
         wahl2 = "K"
-        x()
+        raten()
         cmdK.Enabled = False
     End Sub
 
     Private Sub cmdL_Click(sender As Object, e As EventArgs) Handles cmdL.Click
         wahl = "l"
         wahl2 = "L"
-        x()
+        raten()
         cmdL.Enabled = False
     End Sub
 
     Private Sub cmdM_Click(sender As Object, e As EventArgs) Handles cmdM.Click
         wahl = "m"
         wahl2 = "M"
-        x()
+        raten()
         cmdM.Enabled = False
     End Sub
 
     Private Sub cmdN_Click(sender As Object, e As EventArgs) Handles cmdN.Click
         wahl = "n"
         wahl2 = "N"
-        x()
+        raten()
         cmdN.Enabled = False
     End Sub
 
     Private Sub cmdO_Click(sender As Object, e As EventArgs) Handles cmdO.Click
         wahl = "o"
         wahl2 = "O"
-        x()
+        raten()
         cmdO.Enabled = False
     End Sub
 
     Private Sub cmdP_Click(sender As Object, e As EventArgs) Handles cmdP.Click
         wahl = "p"
         wahl2 = "P"
-        x()
+        raten()
         cmdP.Enabled = False
     End Sub
 
     Private Sub cmdQ_Click(sender As Object, e As EventArgs) Handles cmdQ.Click
         wahl = "q"
         wahl2 = "Q"
-        x()
+        raten()
         cmdQ.Enabled = False
     End Sub
 
     Private Sub cmdR_Click(sender As Object, e As EventArgs) Handles cmdR.Click
         wahl = "r"
         wahl2 = "R"
-        x()
+        raten()
         cmdR.Enabled = False
     End Sub
 
     Private Sub cmdS_Click(sender As Object, e As EventArgs) Handles cmdS.Click
         wahl = "s"
         wahl2 = "S"
-        x()
+        raten()
         cmdS.Enabled = False
     End Sub
 
     Private Sub cmdT_Click(sender As Object, e As EventArgs) Handles cmdT.Click
         wahl = "t"
         wahl2 = "T"
-        x()
+        raten()
         cmdT.Enabled = False
     End Sub
 
     Private Sub cmdU_Click(sender As Object, e As EventArgs) Handles cmdU.Click
         wahl = "u"
         wahl2 = "U"
-        x()
+        raten()
         cmdU.Enabled = False
     End Sub
 
     Private Sub cmdV_Click(sender As Object, e As EventArgs) Handles cmdV.Click
         wahl = "v"
         wahl2 = "V"
-        x()
+        raten()
         cmdV.Enabled = False
     End Sub
 
     Private Sub cmdW_Click(sender As Object, e As EventArgs) Handles cmdW.Click
         wahl = "w"
         wahl2 = "W"
-        x()
+        raten()
         cmdW.Enabled = False
     End Sub
 
     Private Sub cmdX_Click(sender As Object, e As EventArgs) Handles cmdX.Click
         wahl = "x"
         wahl2 = "X"
-        x()
+        raten()
         cmdX.Enabled = False
     End Sub
 
     Private Sub cmdY_Click(sender As Object, e As EventArgs) Handles cmdY.Click
         wahl = "y"
         wahl2 = "Y"
-        x()
+        raten()
         cmdY.Enabled = False
     End Sub
 
     Private Sub cmdZ_Click(sender As Object, e As EventArgs) Handles cmdZ.Click
         wahl = "z"
         wahl2 = "Z"
-        x()
+        raten()
         cmdZ.Enabled = False
     End Sub
 
     Private Sub cmd0_Click(sender As Object, e As EventArgs) Handles cmd0.Click
         wahl = " "
         wahl2 = "_"
-        x()
+        raten()
         cmd0.Enabled = False
     End Sub
 
@@ -285,7 +285,7 @@ Public Class frmHang
     ''' and "A" in the word both count as a hit. For the space button, wahl is " " and the box shows
     ''' "_".
     ''' </summary>
-    Function x()
+    Function raten()
         If Wort.Contains(wahl) Or Wort.Contains(wahl2) Then
             For a = 0 To UBound(Buchstaben)
                 If Buchstaben(a) = wahl Or Buchstaben(a) = wahl2 Then Me.Controls.Item("lblWort" & a).Text = wahl2
