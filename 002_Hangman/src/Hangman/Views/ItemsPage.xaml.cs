@@ -96,8 +96,7 @@ namespace HangMan.Views
                 sr.Close();//Let's close it as we don't need it anymore.
             }
 
-            String[] sSplitResults = new String[370000];
-            sSplitResults = sText.Split('\n');
+            String[] sSplitResults = sText.Split('\n');
             // Starting at 1 leaves slot 0 unfilled, so the first line of the file is never a
             // candidate word. Line i of the file lands in slot i.
             for (Int32 i=1;i< sSplitResults.Length;i++)
@@ -144,16 +143,16 @@ namespace HangMan.Views
                 if (Char.IsLetter(args.NewTextValue[0]))
                 {
                     // on balaye le mot à trouver
-                    Char[] myStringBuilder;
+                    Char[] myLetters;
                     // MyMot.Text has one character per character of the word, so index i lines up
                     // in both strings.
-                    myStringBuilder = MyMot.Text.ToCharArray();
+                    myLetters = MyMot.Text.ToCharArray();
                     for (Int32 i=0;i<m_sMotATrouver.Length;i++)
                     {
                         // Words are uppercased at load, so the guess is uppercased to match.
                         if (m_sMotATrouver[i] == args.NewTextValue.ToUpper()[0])
                         {
-                            myStringBuilder[i] = args.NewTextValue.ToUpper()[0];
+                            myLetters[i] = args.NewTextValue.ToUpper()[0];
                             bFind = true;
                         }
                     }
@@ -199,8 +198,7 @@ namespace HangMan.Views
                                 break;
                         }
                     }
-                    string result = new string(myStringBuilder);
-                    MyMot.Text = result;
+                    MyMot.Text = new string(myLetters);
                     // The win test runs first, and a hit never raises the miss count. The game is
                     // lost on the tenth miss.
                     if (!MyMot.Text.Contains("-"))
