@@ -1,7 +1,5 @@
 namespace HangMan.Views
 {
-    using System.Runtime.CompilerServices;
-    using System.CodeDom.Compiler;
     using Xamarin.Forms;
     using Xamarin.Forms.Xaml;
     
